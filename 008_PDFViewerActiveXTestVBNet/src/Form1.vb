@@ -26,6 +26,10 @@ Partial Public Class Form1
 
     'data
     Private lvwColumnSorter As ListViewColumnSorter
+    'flags of the viewer's property and verb calls: 4 gives values as text, 2 opens without UI
+    Private Const gc_nFlushCacheNormal As Integer = 0
+    Private Const gc_nNoFlushDoc As Integer = 4
+    Private Const gc_nNoFlushBars As Integer = 2
     ''' <summary>
     ''' Starts False, so no notification is skipped until code sets it.
     ''' </summary>
