@@ -34,8 +34,26 @@ Public Module Helpers
         Throw New ArgumentException(sName)
     End Function
 
+    ''' <summary>A control by its Name, or by its field.</summary>
     Public Function Ctl(ByVal f As Form, ByVal sName As String) As Control
-        Return CType(Field(f, sName), Control)
+        Dim c As Control = AllControls(f).FirstOrDefault(Function(x) x.Name = sName)
+        Return If(c, CType(Field(f, sName), Control))
+    End Function
+
+    Public Function Viewer(ByVal f As Form) As AxPDFXCviewAxLib.AxCoPDFXCview
+        Return CType(Field(f, "AxCoPDFXCview1"), AxPDFXCviewAxLib.AxCoPDFXCview)
+    End Function
+
+    Public Function Prop(ByVal f As Form, ByVal sName As String, Optional ByVal nFlags As Integer = 0) As Object
+        Dim v As Object = Nothing
+        Viewer(f).GetProperty(sName, v, nFlags)
+        Return v
+    End Function
+
+    Public Function ActiveID(ByVal f As Form) As Integer
+        Dim n As Integer
+        Viewer(f).GetActiveDocument(n)
+        Return n
     End Function
 
     ''' <summary>Clicks a button; the queued answers handle the modal windows it opens, and message boxes are read and closed.</summary>

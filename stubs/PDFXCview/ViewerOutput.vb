@@ -5,6 +5,7 @@ Imports System.Drawing.Imaging
 Imports System.IO
 Imports System.Linq
 Imports System.Text.RegularExpressions
+Imports BitMiracle.LibTiff.Classic
 
 Namespace AxPDFXCviewAxLib
 
@@ -153,21 +154,42 @@ Namespace AxPDFXCviewAxLib
             Next
         End Sub
 
+        ''' <summary>One page through System.Drawing; several pages into one TIFF through LibTiff.Net, since libgdiplus adds no frames.</summary>
         Private Shared Sub SaveImages(ByVal aImages As List(Of Bitmap), ByVal sFile As String, ByVal fmt As ImageFormat)
             If aImages.Count = 1 Then
                 aImages(0).Save(sFile, fmt)
                 Return
             End If
-            Dim codec As ImageCodecInfo = ImageCodecInfo.GetImageEncoders().First(Function(c) c.FormatID = ImageFormat.Tiff.Guid)
-            Dim ep As New EncoderParameters(1)
-            ep.Param(0) = New EncoderParameter(Encoder.SaveFlag, CLng(EncoderValue.MultiFrame))
-            aImages(0).Save(sFile, codec, ep)
-            ep.Param(0) = New EncoderParameter(Encoder.SaveFlag, CLng(EncoderValue.FrameDimensionPage))
-            For Each img As Bitmap In aImages.Skip(1)
-                aImages(0).SaveAdd(img, ep)
-            Next
-            ep.Param(0) = New EncoderParameter(Encoder.SaveFlag, CLng(EncoderValue.Flush))
-            aImages(0).SaveAdd(ep)
+            Using tif As Tiff = Tiff.Open(sFile, "w")
+                For i As Integer = 0 To aImages.Count - 1
+                    Dim bmp As Bitmap = aImages(i)
+                    tif.SetField(TiffTag.IMAGEWIDTH, bmp.Width)
+                    tif.SetField(TiffTag.IMAGELENGTH, bmp.Height)
+                    tif.SetField(TiffTag.SAMPLESPERPIXEL, 4)
+                    tif.SetField(TiffTag.BITSPERSAMPLE, 8)
+                    tif.SetField(TiffTag.EXTRASAMPLES, 1, New Short() {CShort(ExtraSample.UNASSALPHA)})
+                    tif.SetField(TiffTag.PHOTOMETRIC, Photometric.RGB)
+                    tif.SetField(TiffTag.PLANARCONFIG, PlanarConfig.CONTIG)
+                    tif.SetField(TiffTag.COMPRESSION, Compression.LZW)
+                    tif.SetField(TiffTag.ROWSPERSTRIP, bmp.Height)
+                    tif.SetField(TiffTag.SUBFILETYPE, FileType.PAGE)
+                    tif.SetField(TiffTag.PAGENUMBER, i, aImages.Count)
+                    Dim data As BitmapData = bmp.LockBits(New Rectangle(0, 0, bmp.Width, bmp.Height), ImageLockMode.ReadOnly, PixelFormat.Format32bppArgb)
+                    Dim aRow(bmp.Width * 4 - 1) As Byte
+                    For y As Integer = 0 To bmp.Height - 1
+                        Runtime.InteropServices.Marshal.Copy(data.Scan0 + y * data.Stride, aRow, 0, aRow.Length)
+                        For x As Integer = 0 To aRow.Length - 1 Step 4
+                            ' BGRA in memory, RGBA in the file.
+                            Dim b As Byte = aRow(x)
+                            aRow(x) = aRow(x + 2)
+                            aRow(x + 2) = b
+                        Next
+                        tif.WriteScanline(aRow, y)
+                    Next
+                    bmp.UnlockBits(data)
+                    tif.WriteDirectory()
+                Next
+            End Using
         End Sub
 
         ''' <summary>Prints the pages from the Print settings on the printer stand-in; flag 2 skips the dialog.</summary>
