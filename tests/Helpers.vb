@@ -143,3 +143,16 @@ Public Module Helpers
         Return Path.Combine(Path.GetDirectoryName(GetType(Helpers).Assembly.Location), "data", sName)
     End Function
 End Module
+
+Public Module StandInState
+    ''' <summary>The stand-in's record of the active document (its selection and markups), read for checks.</summary>
+    Public Function ActiveDocument(ByVal f As Form) As Object
+        Dim aDocs = CType(Field(Viewer(f), "m_Docs"), IEnumerable).Cast(Of Object)()
+        Return aDocs.First(Function(d) CInt(Field(d, "ID")) = ActiveID(f))
+    End Function
+
+    ''' <summary>Raises a protected event method of a control, e.g. OnColumnClick.</summary>
+    Public Sub Raise(ByVal c As Control, ByVal sMethod As String, ByVal e As EventArgs)
+        c.GetType().GetMethod(sMethod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {e})
+    End Sub
+End Module

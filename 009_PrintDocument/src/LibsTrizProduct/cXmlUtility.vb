@@ -14,6 +14,10 @@ Public Class cXmlUtility
     ''' Shared cache of serializers for the whole process. Entries are only added, never removed.
     ''' </summary>
     Private Shared _XmlSerializers As Hashtable = New Hashtable
+    ''' <summary>
+    ''' The writers have Namespaces off, so the serializer must declare none (no xmlns:xsi).
+    ''' </summary>
+    Private Shared _NoNamespaces As XmlSerializerNamespaces = New XmlSerializerNamespaces(New XmlQualifiedName() {XmlQualifiedName.Empty})
     '-------------------------------------------------------------------------------
     '-------------------------------------------------------------------------------
     '-------------------------------------------------------------------------------
@@ -30,7 +34,7 @@ Public Class cXmlUtility
         xtw.IndentChar = ControlChars.Tab
         xtw.Indentation = 1
         xtw.Namespaces = False
-        xs.Serialize(xtw, nObject)
+        xs.Serialize(xtw, nObject, _NoNamespaces)
 
         Serialize = sw.ToString
 
@@ -51,7 +55,7 @@ Public Class cXmlUtility
         xtw.Indentation = 1
         xtw.Namespaces = False
 
-        xs.Serialize(xtw, nObject)
+        xs.Serialize(xtw, nObject, _NoNamespaces)
 
         ' Closing the StreamWriter flushes the XML to the file.
         sw.Close()
@@ -72,7 +76,7 @@ Public Class cXmlUtility
         xtw.Indentation = 1
         xtw.Namespaces = False
 
-        xs.Serialize(xtw, nObject)
+        xs.Serialize(xtw, nObject, _NoNamespaces)
 
     End Sub
     '-------------------------------------------------------------------------------
