@@ -64,7 +64,14 @@ Public Module Helpers
         Using t As New Timer With {.Interval = 50}
             AddHandler t.Tick, Sub() AnswerModal(f)
             t.Start()
-            CType(Ctl(f, sName), Button).PerformClick()
+            Dim b As Button = CType(Ctl(f, sName), Button)
+            ' A user first brings the button's tab to the front.
+            Dim c As Control = b
+            Do While c IsNot Nothing
+                If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
+                c = c.Parent
+            Loop
+            b.PerformClick()
             t.Stop()
         End Using
         Application.DoEvents()
