@@ -114,9 +114,12 @@ Namespace AxPDFXCviewAxLib
                 For Each w As Word In line.OrderBy(Function(x) x.BoundingBox.Left)
                     If Not bFirst Then sb.Append(" "c)
                     bFirst = False
+                    ' The box spans the font's size from above the baseline, so all words of a line have one height.
                     Dim b = w.BoundingBox
+                    Dim nSize As Double = w.Letters.Max(Function(l) l.PointSize)
+                    If nSize <= 0 Then nSize = b.Height
                     pt.Words.Add(New TextSpan With {.Page = nPage, .Offset = sb.Length, .Length = w.Text.Length,
-                        .Box = New RectangleF(CSng(b.Left), CSng(p.Height - b.Top), CSng(b.Width), CSng(b.Height))})
+                        .Box = New RectangleF(CSng(b.Left), CSng(p.Height - w.Letters(0).StartBaseLine.Y - nSize * 0.8), CSng(b.Width), CSng(nSize))})
                     sb.Append(w.Text)
                 Next
             Next

@@ -77,7 +77,7 @@ Namespace AxPDFXCviewAxLib
             Dim pt As PageText = doc.Text(nPage)
             For Each w As TextSpan In pt.Words
                 Dim r As RectangleF = ToView(w.Box)
-                Using f As New Font(FontFamily.GenericSansSerif, Math.Max(1, r.Height), GraphicsUnit.Pixel)
+                Using f As New Font(FontFamily.GenericSansSerif, Math.Max(1, r.Height * 0.8F), GraphicsUnit.Pixel)
                     g.DrawString(pt.Text.Substring(w.Offset, w.Length), f, Brushes.Black, r.X, r.Y)
                 End Using
             Next
