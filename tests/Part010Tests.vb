@@ -54,6 +54,8 @@ Public Class Part010Tests
         Click(f, "b_IOSave")
         f.Close()
         Dim g = Start(Of Form1)()
+        Click(g, "BBrowseSource", FileAnswer(MakePdf({New String() {"x"}})))
+        Assert.True(ActiveID(g) > 0)
         Ctl(g, "t_ioRegSrc").Text = sKey
         Click(g, "b_IOLoad")
         Assert.Empty(Messages)
