@@ -75,8 +75,6 @@ Namespace PDFXCviewAxLib
                 Case "Document.pages.count" : Value = m_Doc.PageCount
                 Case "Chars.count", "Words.count" : Value = Count()
                 Case "Char.code" : Value = AscW(m_Doc.Text(m_Page).Text(m_Index))
-                Case "Char.offset" : Value = m_Index
-                Case "Char.length" : Value = 1
                 Case "Word.offset", "Word.length"
                     Dim pt As PageText = m_Doc.Text(m_Page)
                     Dim w As TextSpan = If(m_Index < pt.Words.Count, pt.Words(m_Index), New TextSpan With {.Offset = pt.Text.Length})
