@@ -43,6 +43,7 @@ Namespace AxPDFXCviewAxLib
         Private Shared ReadOnly ExportModes As String() = {"AllToOneMultiImage", "EachRangeToOneMultiImage", "EachToOneImage"}
         Private Shared ReadOnly States As String() = {"Online", "Offline"}
         Private Shared ReadOnly Zooms As String() = {"8,33%", "12,5%", "25%", "50%", "100%", "200%", "400%", "800%", "1600%", "2400%", "3200%", "6400%"}
+        Private Shared ReadOnly FitZooms As String() = {"ActualSize", "FitPage", "FitWidth"}
         Private Shared ReadOnly Enums As New Dictionary(Of String, String())(StringComparer.OrdinalIgnoreCase) From {
             {"Print.RangeType", RangeTypes}, {"Export.Image.RangeType", RangeTypes}, {"Export.Image.Type", ImageTypes}, {"Export.Image.Mode", ExportModes}}
 
@@ -310,11 +311,10 @@ Namespace AxPDFXCviewAxLib
                 Case "pages.zoom"
                     If bSet Then
                         Dim s As String = If(Value Is Nothing, "", Value.ToString().Trim())
-                        Dim nFit As Integer = Array.FindIndex({"ActualSize", "FitPage", "FitWidth"}, Function(f) String.Equals(f, s, StringComparison.OrdinalIgnoreCase))
-                        Dim nPercent As Double
+                        Dim nFit As Integer = Array.FindIndex(FitZooms, Function(f) String.Equals(f, s, StringComparison.OrdinalIgnoreCase))
                         If nFit >= 0 Then
-                            s = {"ActualSize", "FitPage", "FitWidth"}(nFit)
-                        ElseIf Not (s.EndsWith("%") AndAlso Double.TryParse(s.TrimEnd("%"c).Replace(",", "."), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, nPercent) AndAlso nPercent > 0) Then
+                            s = FitZooms(nFit)
+                        ElseIf ZoomPercent(s) <= 0 Then
                             Fail(E_VALUE)
                         End If
                         doc.Zoom = s
@@ -467,13 +467,20 @@ Namespace AxPDFXCviewAxLib
                 Case "LastPage" : SetDocumentProperty(doc.ID, "Pages.Current", doc.PageCount - 1)
                 Case Else
                     ' ZoomIn and ZoomOut step through the percentages from the current one.
-                    Dim nPercent As Double = 100
-                    Double.TryParse(doc.Zoom.TrimEnd("%"c).Replace(",", "."), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, nPercent)
-                    Dim aValues = Zooms.Select(Function(z) Double.Parse(z.TrimEnd("%"c).Replace(",", "."), Globalization.CultureInfo.InvariantCulture)).ToList()
+                    Dim nPercent As Double = ZoomPercent(doc.Zoom)
+                    If nPercent <= 0 Then nPercent = 100
+                    Dim aValues = Zooms.Select(AddressOf ZoomPercent).ToList()
                     Dim n As Integer = If(cmd.Name = "ZoomIn", aValues.FindIndex(Function(v) v > nPercent + 0.001), aValues.FindLastIndex(Function(v) v < nPercent - 0.001))
                     If n >= 0 Then SetDocumentProperty(doc.ID, "Pages.Zoom", Zooms(n))
             End Select
         End Sub
+
+        ''' <summary>The percentage of a zoom such as "12,5%"; 0 for one that is no percentage.</summary>
+        Private Shared Function ZoomPercent(ByVal sZoom As String) As Double
+            Dim nPercent As Double
+            If sZoom.EndsWith("%") AndAlso Double.TryParse(sZoom.TrimEnd("%"c).Replace(",", "."), Globalization.NumberStyles.Float, Globalization.CultureInfo.InvariantCulture, nPercent) Then Return nPercent
+            Return 0
+        End Function
 
         ''' <summary>Evaluates the script with Jint; the result is its completion value as text.</summary>
         Public Sub RunJavaScript(ByVal Script As String, ByRef Result As String, Optional ByVal Flags As Integer = 0, Optional ByVal Reserved As Integer = 0)
