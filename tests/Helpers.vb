@@ -158,6 +158,14 @@ Public Module StandInState
         Return aDocs.First(Function(d) CInt(Field(d, "ID")) = ActiveID(f))
     End Function
 
+    ''' <summary>Selects the row of a command list (004, 008) whose Name column holds sName.</summary>
+    Public Function SelectCommand(ByVal lv As ListView, ByVal sName As String) As ListViewItem
+        Dim item = lv.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(2).Text = sName)
+        item.Selected = True
+        Application.DoEvents()
+        Return item
+    End Function
+
     ''' <summary>Raises a protected event method of a control, e.g. OnColumnClick.</summary>
     Public Sub Raise(ByVal c As Control, ByVal sMethod As String, ByVal e As EventArgs)
         c.GetType().GetMethod(sMethod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, {e})

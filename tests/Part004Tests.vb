@@ -6,13 +6,6 @@ Public Class Part004Tests
         Return lv.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(2).Text).ToArray()
     End Function
 
-    Private Shared Function Row(ByVal lv As ListView, ByVal sName As String) As ListViewItem
-        Dim item = lv.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(2).Text = sName)
-        item.Selected = True
-        Application.DoEvents()
-        Return item
-    End Function
-
     <Fact>
     Public Sub ListHidesUnnamedAndSortsByTheClickedColumn()
         Dim f = Start(Of Form1)()
@@ -38,15 +31,15 @@ Public Class Part004Tests
         Viewer(f).OpenDocument(MakePdf({New String() {"first"}, New String() {"second"}, New String() {"third needle"}}))
         Dim sCurrent As String = "Documents[#" & ActiveID(f) & "].Pages.Current"
         Dim lv = CType(Ctl(f, "listView1"), ListView)
-        Row(lv, "Find")
+        SelectCommand(lv, "Find")
         Assert.True(Ctl(f, "e_FindTextPrm").Visible)
         Ctl(f, "e_FindTextPrm").Text = "Needle"
         Click(f, "b_CommandExecute")
         Assert.Equal(2, Prop(f, sCurrent))
-        Row(lv, "PrevPage")
+        SelectCommand(lv, "PrevPage")
         Raise(lv, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))
         Assert.Equal(1, Prop(f, sCurrent))
-        Dim item = Row(lv, "NextPage")
+        Dim item = SelectCommand(lv, "NextPage")
         Assert.Equal("Turn Off", Ctl(f, "b_CommandTurnOnOff").Text)
         Click(f, "b_CommandTurnOnOff")
         Assert.Equal("Offline", item.SubItems(1).Text)
@@ -57,10 +50,10 @@ Public Class Part004Tests
         Assert.Equal("Online", item.SubItems(1).Text)
         Click(f, "b_CommandExecute")
         Assert.Equal(2, Prop(f, sCurrent))
-        Row(lv, "ZoomIn")
+        SelectCommand(lv, "ZoomIn")
         Click(f, "b_CommandExecute")
         Assert.Equal("200%", Prop(f, "Documents[#" & ActiveID(f) & "].Pages.Zoom", 4))
-        Row(lv, "ZoomOut")
+        SelectCommand(lv, "ZoomOut")
         Click(f, "b_CommandExecute")
         Click(f, "b_CommandExecute")
         Assert.Equal("50%", Prop(f, "Documents[#" & ActiveID(f) & "].Pages.Zoom", 4))

@@ -167,17 +167,11 @@ Public Class Part008Tests
         Dim f = Start(Of Form1)()
         Open(f, MakePdf({New String() {"1"}, New String() {"Target word"}}))
         Dim lv = CType(Ctl(f, "listView1"), ListView)
-        Dim Row = Function(s As String)
-                      Dim it = lv.Items.Cast(Of ListViewItem).First(Function(i) i.SubItems(2).Text = s)
-                      it.Selected = True
-                      Application.DoEvents()
-                      Return it
-                  End Function
-        Row("Find")
+        SelectCommand(lv, "Find")
         Ctl(f, "e_FindTextPrm").Text = "target"
         Click(f, "b_CommandExecute")
         Assert.Equal("Current Page: 2", Ctl(f, "l_CurrentPage").Text)
-        Dim first = Row("FirstPage")
+        Dim first = SelectCommand(lv, "FirstPage")
         Click(f, "b_CommandTurnOnOff")
         Assert.Equal("Offline", first.SubItems(1).Text)
         Click(f, "b_CommandExecute")
