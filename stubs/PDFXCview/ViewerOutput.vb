@@ -146,9 +146,11 @@ Namespace AxPDFXCviewAxLib
                 aFiles = aRanges
             End If
             Dim sBase As String = If(doc.FileName = "", "Document", Path.GetFileNameWithoutExtension(doc.FileName))
+            Dim nDpi As Integer = CInt(m_Props("Export.Image.Resolution"))
+            Dim clrBack As Color = Color.FromArgb(CInt(m_Props("Export.Image.Background")))
             For Each aPages As List(Of Integer) In aFiles
                 Dim sFile As String = CStr(m_Props("Export.Image.FileName")).Replace("<File Name>", sBase).Replace("<Page Number>", (aPages(0) + 1).ToString())
-                Dim aImages = aPages.Select(Function(p) RenderPage(doc, p, CInt(m_Props("Export.Image.Resolution")), Color.FromArgb(CInt(m_Props("Export.Image.Background"))))).ToList()
+                Dim aImages = aPages.Select(Function(p) RenderPage(doc, p, nDpi, clrBack)).ToList()
                 SaveImages(aImages, Path.Combine(sFolder, sFile & sExt), fmt)
                 aImages.ForEach(Sub(i) i.Dispose())
             Next
