@@ -58,20 +58,32 @@ Public Module Helpers
 
     ''' <summary>Clicks a button; the queued answers handle the modal windows it opens, and message boxes are read and closed.</summary>
     Public Sub Click(ByVal f As Form, ByVal sName As String, ParamArray aAnswers As Action(Of Form)())
+        Answering(f, aAnswers, Sub()
+                                   Dim b As Button = CType(Ctl(f, sName), Button)
+                                   ' A user first brings the button's tab to the front.
+                                   Dim c As Control = b
+                                   Do While c IsNot Nothing
+                                       If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
+                                       c = c.Parent
+                                   Loop
+                                   b.PerformClick()
+                               End Sub)
+    End Sub
+
+    ''' <summary>Gives a control the focus and presses a key on it, answering modal windows as Click does.</summary>
+    Public Sub Press(ByVal f As Form, ByVal c As Control, ByVal keyData As Keys, ParamArray aAnswers As Action(Of Form)())
+        c.Focus()
+        Answering(f, aAnswers, Sub() Raise(c, "OnKeyDown", New KeyEventArgs(keyData)))
+    End Sub
+
+    Private Sub Answering(ByVal f As Form, ByVal aAnswers As Action(Of Form)(), ByVal act As Action)
         For Each a In aAnswers
             s_Answers.Enqueue(a)
         Next
         Using t As New Timer With {.Interval = 50}
             AddHandler t.Tick, Sub() AnswerModal(f)
             t.Start()
-            Dim b As Button = CType(Ctl(f, sName), Button)
-            ' A user first brings the button's tab to the front.
-            Dim c As Control = b
-            Do While c IsNot Nothing
-                If TypeOf c Is TabPage Then CType(c.Parent, TabControl).SelectedTab = CType(c, TabPage)
-                c = c.Parent
-            Loop
-            b.PerformClick()
+            act()
             t.Stop()
         End Using
         Application.DoEvents()

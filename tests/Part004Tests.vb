@@ -28,7 +28,8 @@ Public Class Part004Tests
     <Fact>
     Public Sub ExecuteRunsTheSelectedCommandAndAnOfflineOneRefuses()
         Dim f = Start(Of Form1)()
-        Viewer(f).OpenDocument(MakePdf({New String() {"first"}, New String() {"second"}, New String() {"third needle"}}))
+        Press(f, Viewer(f), Keys.Control Or Keys.O, FileAnswer(MakePdf({New String() {"first"}, New String() {"second"}, New String() {"third needle"}})))
+        Assert.True(ActiveID(f) > 0)
         Dim sCurrent As String = "Documents[#" & ActiveID(f) & "].Pages.Current"
         Dim lv = CType(Ctl(f, "listView1"), ListView)
         SelectCommand(lv, "Find")

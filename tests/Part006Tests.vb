@@ -38,6 +38,14 @@ Public Class Part006Tests
     <Fact>
     Public Sub ShowOpenDialogOpensThroughTheViewersDialogAndCloseClosesIt()
         Dim f = Start(Of Form1)()
+        Click(f, "ButtonBrowseControl", FileAnswer(DataFile("secret.pdf")), DialogAnswer("wrong"))
+        Click(f, "ButtonBrowseControl", FileAnswer(DataFile("secret.pdf")), DialogAnswer("secret"))
+        Assert.Equal({"The password is wrong or missing"}, Messages)
+        Messages.Clear()
+        Dim title As Object = Nothing
+        Viewer(f).GetDocumentProperty(ActiveID(f), "Title", title)
+        Assert.Equal("Secret Title", title)
+        Click(f, "ButtonCloseActiveDocument")
         Click(f, "ButtonBrowseControl", FileAnswer(MakePdf({New String() {"x"}})))
         Click(f, "ButtonBrowseControl", FileAnswer(MakePdf({New String() {"y"}})))
         Assert.Empty(Messages)

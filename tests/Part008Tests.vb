@@ -121,6 +121,7 @@ Public Class Part008Tests
         Check(f, "cb_DenyContext").Checked = True
         Check(f, "cb_DenyProgressDisplaying").Checked = True
         Assert.Equal({0, 1, 1}, {Prop(f, "General.AllowAllAccelerators"), Prop(f, "General.DenyAllContextMenus"), Prop(f, "General.DenyProgressDisplaying")})
+        Press(f, Viewer(f), Keys.Control Or Keys.O)
         ' Cached changes wait for Apply.
         Check(f, "cb_ChacheChanges").Checked = True
         Check(f, "cb_DenyExport").Checked = True
@@ -145,6 +146,7 @@ Public Class Part008Tests
     <Fact>
     Public Sub ViewTabSwitchesBarsAndPanes()
         Dim f = Start(Of Form1)()
+        Assert.Equal({"File", "Standard", "Zoom"}, Items(f, "ListView_View1").Where(Function(i) i.Checked).Select(Function(i) i.Text))
         Dim find = Items(f, "ListView_View1").First(Function(i) i.Text = "Find")
         find.Checked = True
         Assert.Equal(1, Prop(f, "View.Bars[""Find""].Visible"))

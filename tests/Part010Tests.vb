@@ -42,6 +42,9 @@ Public Class Part010Tests
         Ctl(g, "t_ioFileSrc").Text = sFile & ".missing"
         Click(g, "b_IOLoad")
         Assert.Equal({"The settings source does not exist"}, Messages)
+        Ctl(g, "t_ioFileDst").Text = "/nonexistent/dir/x.dat"
+        Click(g, "b_IOSave")
+        Assert.StartsWith("The settings target can't be written: ", Messages(1))
         g.Close()
     End Sub
 

@@ -493,18 +493,15 @@ Done:
             End If
 
 
-            ' With an empty prefix the Visible state is not read and the items stay unchecked.
-            If 0 < sPrefix.Length Then
-                sProp = sPrefix + sProcessed + "Visible"
+            sProp = sPrefix + sProcessed + "Visible"
 
-                If Not TryGetProperty(sProp, vProp) Then
-                    Exit Sub
-                End If
-                If vProp = 0 Then
-                    lvItem.Checked = False
-                Else
-                    lvItem.Checked = True
-                End If
+            If Not TryGetProperty(sProp, vProp) Then
+                Exit Sub
+            End If
+            If vProp = 0 Then
+                lvItem.Checked = False
+            Else
+                lvItem.Checked = True
             End If
 
             sProp = sPrefix + sProcessed + "ID"
@@ -548,18 +545,16 @@ Done:
                 lvItem.Text = sName
 
                 sTooltip = ""
-                If 0 < sPrefix.Length Then
-                    sProp = sPrefix + sProcessed + "Visible"
+                sProp = sPrefix + sProcessed + "Visible"
 
-                    If Not TryGetProperty(sProp, vProp) Then
-                        Exit Sub
-                    End If
+                If Not TryGetProperty(sProp, vProp) Then
+                    Exit Sub
+                End If
 
-                    If vProp = 0 Then
-                        lvItem.Checked = False
-                    Else
-                        lvItem.Checked = True
-                    End If
+                If vProp = 0 Then
+                    lvItem.Checked = False
+                Else
+                    lvItem.Checked = True
                 End If
 
                 lvItem.SubItems.Add(sLvValue)

@@ -104,7 +104,8 @@ Namespace AxPDFXCviewAxLib
 
 #Region "Documents"
         Public Sub OpenDocument(ByVal FileName As String, Optional ByVal Password As String = "", Optional ByRef DocID As Integer = 0, Optional ByVal Flags As Integer = 0)
-            If FileName = "" Then
+            Dim bDialog As Boolean = FileName = ""
+            If bDialog Then
                 If (Flags And 2) <> 0 Then Fail(E_NOUI)
                 Using dlg As New OpenFileDialog With {.Filter = "PDF files (*.pdf)|*.pdf|All files (*.*)|*.*"}
                     If dlg.ShowDialog(Me) <> DialogResult.OK Then Fail(E_CANCEL)
@@ -112,7 +113,30 @@ Namespace AxPDFXCviewAxLib
                 End Using
             End If
             If Not File.Exists(FileName) Then Fail(E_FILE)
-            DocID = AddDocument(FileName, File.ReadAllBytes(FileName), Password)
+            Try
+                DocID = AddDocument(FileName, File.ReadAllBytes(FileName), Password)
+            Catch ex As COMException When bDialog AndAlso Password = "" AndAlso ex.ErrorCode = E_PASSWORD
+                ' A document chosen in the own dialog asks for the password it needs.
+                Password = ViewerDialog.Ask(Me, "Password", "Password of " & Path.GetFileName(FileName) & ":")
+                If Password Is Nothing Then Fail(E_CANCEL)
+                DocID = AddDocument(FileName, File.ReadAllBytes(FileName), Password)
+            End Try
+        End Sub
+
+        ''' <summary>Ctrl+O opens a document through the own dialog while General.AllowAllAccelerators is 1; a click gives the focus.</summary>
+        Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
+            MyBase.OnKeyDown(e)
+            If e.KeyData <> (Keys.Control Or Keys.O) OrElse CInt(m_Props("General.AllowAllAccelerators")) = 0 Then Return
+            Try
+                OpenDocument("")
+            Catch ex As COMException
+                MessageBox.Show(Me, ex.Message, CStr(m_Props("General.ApplicationTitle")))
+            End Try
+        End Sub
+
+        Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
+            Focus()
+            MyBase.OnMouseDown(e)
         End Sub
 
         Private Function AddDocument(ByVal sFileName As String, ByVal aBytes As Byte(), ByVal sPassword As String) As Integer

@@ -31,6 +31,7 @@ Namespace AxPDFXCviewAxLib
         Friend Const E_SETTINGS As Integer = &H82040014
         Friend Const E_VERB As Integer = &H82040015
         Friend Const E_INDEX As Integer = &H82040016
+        Friend Const E_SETTINGSWRITE As Integer = &H82040017
 
         Private ReadOnly s_Texts As New Dictionary(Of Integer, String) From {
             {E_NAME, "The property name is unknown"},
@@ -54,7 +55,8 @@ Namespace AxPDFXCviewAxLib
             {E_SCRIPT, "JavaScript error"},
             {E_SETTINGS, "The settings source does not exist"},
             {E_VERB, "The verb is unknown"},
-            {E_INDEX, "The index is out of range"}}
+            {E_INDEX, "The index is out of range"},
+            {E_SETTINGSWRITE, "The settings target can't be written"}}
 
         ' The detail of the last failure of each code, e.g. the interpreter's message.
         Private ReadOnly s_Details As New Dictionary(Of Integer, String)

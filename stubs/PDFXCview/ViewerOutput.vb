@@ -24,6 +24,7 @@ Namespace AxPDFXCviewAxLib
             Dim aBars = m_Bars.Where(Function(b) b.Visible <> 0).Select(Function(b) b.Name).ToList()
             If doc Is Nothing Then
                 aLines.Add("No document")
+                If CInt(m_Props("General.AllowAllAccelerators")) <> 0 Then aLines.Add("Ctrl+O opens a document")
             Else
                 aLines.Add(If(doc.FileName = "", "(opened from a stream)", Path.GetFileName(doc.FileName)))
                 aLines.Add("Page " & (doc.Current + 1) & " of " & doc.PageCount & "   " & ViewerDocument.Layouts(doc.Layout) & "   " & doc.Zoom)

@@ -42,7 +42,7 @@ Namespace AxPDFXCviewAxLib
                     File.WriteAllLines(sTarget, aValues.Select(Function(kv) kv.Key & "=" & kv.Value))
                 End If
             Catch ex As Exception When TypeOf ex Is IOException OrElse TypeOf ex Is UnauthorizedAccessException OrElse TypeOf ex Is ArgumentException
-                Fail(E_SETTINGS, ex.Message)
+                Fail(E_SETTINGSWRITE, ex.Message)
             End Try
         End Sub
 
