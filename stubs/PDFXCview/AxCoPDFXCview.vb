@@ -123,7 +123,7 @@ Namespace AxPDFXCviewAxLib
             End Try
         End Sub
 
-        ''' <summary>Ctrl+O opens a document through the own dialog while General.AllowAllAccelerators is 1; a click gives the focus.</summary>
+        ''' <summary>Ctrl+O opens a document through the own dialog while General.AllowAllAccelerators is 1.</summary>
         Protected Overrides Sub OnKeyDown(ByVal e As KeyEventArgs)
             MyBase.OnKeyDown(e)
             If e.KeyData <> (Keys.Control Or Keys.O) OrElse CInt(m_Props("General.AllowAllAccelerators")) = 0 Then Return
@@ -134,6 +134,7 @@ Namespace AxPDFXCviewAxLib
             End Try
         End Sub
 
+        ''' <summary>A click on the face gives it the focus, so that its keys reach it.</summary>
         Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
             Focus()
             MyBase.OnMouseDown(e)
