@@ -113,13 +113,14 @@ Namespace AxPDFXCviewAxLib
                 End Using
             End If
             If Not File.Exists(FileName) Then Fail(E_FILE)
+            Dim aBytes As Byte() = File.ReadAllBytes(FileName)
             Try
-                DocID = AddDocument(FileName, File.ReadAllBytes(FileName), Password)
+                DocID = AddDocument(FileName, aBytes, Password)
             Catch ex As COMException When bDialog AndAlso Password = "" AndAlso ex.ErrorCode = E_PASSWORD
                 ' A document chosen in the own dialog asks for the password it needs.
                 Password = ViewerDialog.Ask(Me, "Password", "Password of " & Path.GetFileName(FileName) & ":")
                 If Password Is Nothing Then Fail(E_CANCEL)
-                DocID = AddDocument(FileName, File.ReadAllBytes(FileName), Password)
+                DocID = AddDocument(FileName, aBytes, Password)
             End Try
         End Sub
 
