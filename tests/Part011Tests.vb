@@ -15,7 +15,12 @@ Public Class Part011Tests
 
     <Fact>
     Public Sub SelectNextWordWalksThePageAndStartsAgain()
-        Dim f = Opened()
+        Dim f = Start(Of Form1)()
+        Click(f, "bSelection")
+        Click(f, "bHighltight")
+        Assert.Equal({"No open document", "No open document"}, Messages)
+        f.Close()
+        f = Opened()
         Assert.True(ActiveID(f) > 0)
         Dim aSelected As New List(Of String)
         For i As Integer = 1 To 5

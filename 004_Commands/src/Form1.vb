@@ -73,8 +73,6 @@ Public Class Form1
             ' designer's columns. Other code reads them by index 0 to 2.
             Dim listViewLine As ListViewItem = New ListViewItem(PropValue.ToString())
 
-            ValidItemsCount += 1
-
             PropValueStr = "Commands[" + i.ToString() + "].State"
             PropValue = 0
             Try
@@ -108,6 +106,7 @@ Public Class Form1
 
             listViewLine.SubItems.Add(PropValue.ToString())
             listView1.Items.Add(listViewLine)
+            ValidItemsCount += 1
 
         Next i
         ' Each reload resets sorting to the Name column, ascending. A later click on Name then

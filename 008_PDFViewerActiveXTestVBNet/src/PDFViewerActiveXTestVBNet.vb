@@ -244,7 +244,6 @@ Partial Public Class Form1
 			' UpdateTurnButtonText, b_CommandTurnOnOff_Click and the Find checks read cells by
 			' these positions.
 			lvi1 = New ListViewItem(value.ToString)
-			nDisplCommands += 1
 
 			propName = "Commands[" + i.ToString + "].State"
 			value = 0
@@ -275,6 +274,7 @@ Partial Public Class Form1
 			End Try
 			lvi1.SubItems.Add(value.ToString)
 			listView1.Items.Add(lvi1)
+			nDisplCommands += 1
 		Next i
 
 		' Column 2 is the command name.

@@ -56,6 +56,10 @@ Public Class Form1
     Private Sub bSelection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bSelection.Click
         Dim DocID As Integer
         AxCoPDFXCview1.GetActiveDocument(DocID)
+        If (DocID < 0) Then
+            MessageBox.Show("No open document")
+            Return
+        End If
 
 
         Dim nOffset As Integer = Nothing
@@ -67,6 +71,7 @@ Public Class Form1
         If (spPnt IsNot Nothing And nLength = 0) Then
             MessageBox.Show("End of page")
             m_CurrWord = 0
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(spPnt)
             Return
         End If
 
@@ -87,6 +92,10 @@ Public Class Form1
     Private Sub bHighltight_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bHighltight.Click
         Dim DocID As Integer
         AxCoPDFXCview1.GetActiveDocument(DocID)
+        If (DocID < 0) Then
+            MessageBox.Show("No open document")
+            Return
+        End If
 
         Dim nOffset As Integer = Nothing
         Dim nLength As Integer = Nothing
@@ -96,6 +105,7 @@ Public Class Form1
         If (spPnt IsNot Nothing And nLength = 0) Then
             MessageBox.Show("End of page")
             m_CurrWord = 0
+            System.Runtime.InteropServices.Marshal.ReleaseComObject(spPnt)
             Return
         End If
 
@@ -171,7 +181,7 @@ Public Class Form1
 
             ' Items that come back as Nothing are skipped; every other character is released right
             ' after its code is read.
-            For i As Integer = 0 To nCount
+            For i As Integer = 0 To nCount - 1
                 Dim charsp As IPDFXCsmartp = Nothing
                 charssp.GetItemPointByIndex(i, charsp)
                 If (charsp Is Nothing) Then

@@ -62,11 +62,11 @@ Namespace PDFXCviewAxLib
             Return If(m_Kind = "Chars", pt.Text.Length, pt.Words.Count)
         End Function
 
-        ''' <summary>The item of Chars or Words at Index; Nothing past the last.</summary>
+        ''' <summary>The item of Chars or Words at Index; an index past the last fails, as the control's other lists do.</summary>
         Public Sub GetItemPointByIndex(ByVal Index As Integer, ByRef ItemPoint As Object) Implements IPDFXCsmartp.GetItemPointByIndex
             If m_Kind <> "Chars" AndAlso m_Kind <> "Words" Then Fail(E_NAME)
-            ItemPoint = Nothing
-            If Index >= 0 AndAlso Index < Count() Then ItemPoint = Wrap(New SmartPoint(m_Owner, m_Doc, m_Page, m_Kind.TrimEnd("s"c), Index))
+            If Index < 0 OrElse Index >= Count() Then Fail(E_INDEX)
+            ItemPoint = Wrap(New SmartPoint(m_Owner, m_Doc, m_Page, m_Kind.TrimEnd("s"c), Index))
         End Sub
 
         Public Sub GetProperty(ByVal Name As String, ByRef Value As Object, ByVal Flags As Integer) Implements IPDFXCsmartp.GetProperty

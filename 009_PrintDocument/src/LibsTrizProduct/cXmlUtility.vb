@@ -55,10 +55,12 @@ Public Class cXmlUtility
         xtw.Indentation = 1
         xtw.Namespaces = False
 
-        xs.Serialize(xtw, nObject, _NoNamespaces)
-
-        ' Closing the StreamWriter flushes the XML to the file.
-        sw.Close()
+        Try
+            xs.Serialize(xtw, nObject, _NoNamespaces)
+        Finally
+            ' Closing the StreamWriter flushes the XML to the file, and frees it also when Serialize fails.
+            sw.Close()
+        End Try
 
     End Sub
     '-------------------------------------------------------------------------------
