@@ -23,7 +23,7 @@ Public Class Form1
     'Open the document by using the specified file name
     Private Sub BBrowseSource_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BBrowseSource.Click
 
-        Dim iHRESULT As Integer
+        Dim nDocID As Integer
 
         If openFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             'Get the selected file name and display it in the text box
@@ -35,7 +35,7 @@ Public Class Form1
 
         'Open the custom document
         Try
-           Call AxCoPDFXCview1.OpenDocument(TBSourceFileName.Text, "", iHRESULT, 0)
+           Call AxCoPDFXCview1.OpenDocument(TBSourceFileName.Text, "", nDocID, 0)
         Catch ex As Exception
             ShowErrorMessage(Marshal.GetHRForException(ex))
         End Try

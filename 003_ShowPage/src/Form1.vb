@@ -41,10 +41,10 @@ Partial Public Class Form1
         Dim ToolbarCmdID As Integer
         ToolbarCmdID = 32889
 
-        Dim a As Object = ToolbarCmdID
-        Dim b As Object = 0
+        Dim vCommand As Object = ToolbarCmdID
+        Dim vResult As Object = 0
         Try
-            AxCoPDFXCview1.DoVerb("", "ExecuteCommand", a, b, 0)
+            AxCoPDFXCview1.DoVerb("", "ExecuteCommand", vCommand, vResult, 0)
         Catch ex As Exception
             ShowErrorMessage(Marshal.GetHRForException(ex))
         End Try
@@ -52,17 +52,17 @@ Partial Public Class Form1
 
     Private Sub BGoToPage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BGoToPage.Click
         Dim propName As String
-        Dim clsid As Integer
+        Dim nDocID As Integer
 
         Try
-            AxCoPDFXCview1.GetActiveDocument(clsid)
+            AxCoPDFXCview1.GetActiveDocument(nDocID)
         Catch ex As Exception
             ShowErrorMessage(Marshal.GetHRForException(ex))
             Return
         End Try
 
         ' A handle of -1 means no document is open, so nothing is sent to the viewer.
-        If clsid = -1 Then
+        If nDocID = -1 Then
             MessageBox.Show("There are no opened document.", "Error")
             Return
         End If
@@ -72,9 +72,9 @@ Partial Public Class Form1
         propValue = Convert.ToInt32((NUDGoToPage.Value - 1))
         propName = "Pages.Current"
 
-        Dim b As Object = propValue
+        Dim vPage As Object = propValue
         Try
-            AxCoPDFXCview1.SetDocumentProperty(clsid, propName, b, 0)
+            AxCoPDFXCview1.SetDocumentProperty(nDocID, propName, vPage, 0)
         Catch ex As Exception
             ShowErrorMessage(Marshal.GetHRForException(ex))
         End Try

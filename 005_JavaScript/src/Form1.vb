@@ -32,10 +32,10 @@ Public Partial Class Form1
 			' Cancelling keeps the open document.
 			Return
 		End If
-		Dim [error] As Integer
+		Dim nDocID As Integer
 
 		Try
-			Call AxCoPDFXCview1.OpenDocument(TBSourceFileName.Text, "", [error], 0)
+			Call AxCoPDFXCview1.OpenDocument(TBSourceFileName.Text, "", nDocID, 0)
 		Catch ex As System.Exception
 			' The exception is turned back into its HRESULT so the viewer can describe it.
 			Call ShowErrorMessage(Runtime.InteropServices.Marshal.GetHRForException(ex))

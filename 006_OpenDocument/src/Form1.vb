@@ -28,8 +28,8 @@ Public Class Form1
         End If
         Try
             'In this case Document is opened synchronous. When "OpenDocument" function finished - Document is opened.
-            Dim Result As Integer
-            AxCoPDFXCview1.OpenDocument(TextBoxSourceFileName.Text, TextBoxPassword.Text, Result, 0)
+            Dim nDocID As Integer
+            AxCoPDFXCview1.OpenDocument(TextBoxSourceFileName.Text, TextBoxPassword.Text, nDocID, 0)
         Catch ex As Exception
             ' GetHRForException turns the caught exception back into the HRESULT the viewer
             ' raised, so its text can be looked up.
@@ -38,11 +38,11 @@ Public Class Form1
         Exit Sub
     End Sub
 
-    Private Sub ButtonBroswControl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBrowseControl.Click
+    Private Sub ButtonBrowseControl_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonBrowseControl.Click
         Try
-            Dim Result As Integer
+            Dim nDocID As Integer
             ' Empty file name and password let the viewer show its own open dialog.
-            AxCoPDFXCview1.OpenDocument("", "", Result, 0)    'Simple way
+            AxCoPDFXCview1.OpenDocument("", "", nDocID, 0)    'Simple way
         Catch ex As Exception
             ShowErrorMessage(Marshal.GetHRForException(ex))
         End Try

@@ -116,7 +116,7 @@ Public Class IStreamWrapper
     Private Sub SetSize(ByVal dlibMove As Long) Implements System.Runtime.InteropServices.ComTypes.IStream.SetSize
     End Sub
 
-    Private Sub Stat(ByRef pstatstg As System.Runtime.InteropServices.ComTypes.STATSTG, ByVal ByValgrfStatFlag As Integer) Implements System.Runtime.InteropServices.ComTypes.IStream.Stat
+    Private Sub Stat(ByRef pstatstg As System.Runtime.InteropServices.ComTypes.STATSTG, ByVal grfStatFlag As Integer) Implements System.Runtime.InteropServices.ComTypes.IStream.Stat
         pstatstg = New System.Runtime.InteropServices.ComTypes.STATSTG
     End Sub
 

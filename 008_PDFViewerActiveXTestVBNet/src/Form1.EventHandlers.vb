@@ -174,15 +174,16 @@ Partial Public Class Form1
 
 
     Private Sub b_OpenDoc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles b_OpenDoc.Click
-        Dim aAttach As Integer
+        Dim nDocID As Integer
 
         Try
             Dim nFlags As Integer = 0
 
-            ' Flag 2 is passed only when "open without UI" is ticked; otherwise the flags are 0.
-            If cb_OpenWithoutUI.Checked = True Then nFlags = 2
+            ' The no-UI flag is passed only when "open without UI" is ticked; otherwise the flags
+            ' are 0.
+            If cb_OpenWithoutUI.Checked = True Then nFlags = gc_nNoFlushBars
 
-            AxCoPDFXCview1.OpenDocument(t_OpenDocFileName.Text, t_OpenDocPass.Text, aAttach, nFlags)
+            AxCoPDFXCview1.OpenDocument(t_OpenDocFileName.Text, t_OpenDocPass.Text, nDocID, nFlags)
         Catch ex As Exception
             ShowErrorMessage(Marshal.GetHRForException(ex))
         End Try
@@ -246,15 +247,15 @@ Partial Public Class Form1
         ' An empty script is not sent to the viewer.
         If t_Jscript.Text.Length = 0 Then Exit Sub
 
-        Dim score As String = ""
+        Dim sResult As String = ""
         Try
-            AxCoPDFXCview1.RunJavaScript(t_Jscript.Text, score, 0, 0)
+            AxCoPDFXCview1.RunJavaScript(t_Jscript.Text, sResult, 0, 0)
         Catch ex As Exception
             ShowErrorMessage(Marshal.GetHRForException(ex))
         End Try
-        ' Runs even after a failed call. The result box then shows whatever score holds, which
+        ' Runs even after a failed call. The result box then shows whatever sResult holds, which
         ' starts empty.
-        t_Jresult.Text = score
+        t_Jresult.Text = sResult
     End Sub
 
 
@@ -284,7 +285,7 @@ Partial Public Class Form1
 
 
     Private Sub nud_GoToPage_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles nud_GoToPage.ValueChanged
-        Dim pageNum As Integer
+        Dim nDocID As Integer
         Dim NewPage As Integer
         Dim sProp As String
 
@@ -292,15 +293,14 @@ Partial Public Class Form1
         If processingDoc Then Exit Sub
 
         Try
-            ' pageNum receives the active document ID, not a page. A value of -1 means no document
-            ' is open.
-            AxCoPDFXCview1.GetActiveDocument(pageNum)
+            ' A value of -1 means no document is open.
+            AxCoPDFXCview1.GetActiveDocument(nDocID)
         Catch ex As Exception
             ShowErrorMessage(Marshal.GetHRForException(ex))
             Exit Sub
         End Try
 
-        If pageNum = -1 Then Exit Sub
+        If nDocID = -1 Then Exit Sub
 
         ' The spin box is 1-based and Pages.Current is 0-based. For example, a value of 5 sets
         ' page index 4.
@@ -319,7 +319,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub cb_PagesLayout_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cob_PagesLayout.SelectedIndexChanged
+    Private Sub cob_PagesLayout_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cob_PagesLayout.SelectedIndexChanged
         If processingDoc Then Exit Sub
 
         Dim nDocId As Integer = g_nActiveDocID
@@ -600,9 +600,8 @@ Done:
 
             If bValue Then vVal = 1
 
-            ' The base flags are 0. nCache adds 1 when changes are to be cached until
-            ' ApplyAllCachedChanges.
-            AxCoPDFXCview1.SetProperty(sProp, vVal, 0 Or nCache)
+            ' nCache adds 1 when changes are to be cached until ApplyAllCachedChanges.
+            AxCoPDFXCview1.SetProperty(sProp, vVal, gc_nFlushCacheNormal Or nCache)
         Catch ex As Exception
             ShowErrorMessage(Marshal.GetHRForException(ex))
         End Try
@@ -646,7 +645,7 @@ Done:
                 sVal = "Exactly"
             End If
 
-            AxCoPDFXCview1.SetProperty(sProp, sVal, 0 Or nCache)
+            AxCoPDFXCview1.SetProperty(sProp, sVal, gc_nFlushCacheNormal Or nCache)
         Catch ex As Exception
         End Try
 
@@ -657,7 +656,7 @@ Done:
             sProp = "Print.RangeText"
             sVal = t_printExactly.Text
 
-            AxCoPDFXCview1.SetProperty(sProp, sVal, 0 Or nCache)
+            AxCoPDFXCview1.SetProperty(sProp, sVal, gc_nFlushCacheNormal Or nCache)
         Catch ex As Exception
         End Try
 
@@ -672,7 +671,7 @@ Done:
                 vVal = 0
             End If
 
-            AxCoPDFXCview1.SetProperty(sProp, vVal, 0 Or nCache)
+            AxCoPDFXCview1.SetProperty(sProp, vVal, gc_nFlushCacheNormal Or nCache)
         Catch ex As Exception
         End Try
 
@@ -687,7 +686,7 @@ Done:
                 vVal = 0
             End If
 
-            AxCoPDFXCview1.SetProperty(sProp, vVal, 0 Or nCache)
+            AxCoPDFXCview1.SetProperty(sProp, vVal, gc_nFlushCacheNormal Or nCache)
         Catch ex As Exception
         End Try
 
@@ -716,7 +715,7 @@ Done:
 
             If bValue Then vVal = 1
 
-            AxCoPDFXCview1.SetProperty(sProp, vVal, 0 Or nCache)
+            AxCoPDFXCview1.SetProperty(sProp, vVal, gc_nFlushCacheNormal Or nCache)
         Catch ex As Exception
             ShowErrorMessage(Marshal.GetHRForException(ex))
         End Try
@@ -738,7 +737,7 @@ Done:
 
             If bValue Then vVal = 1
 
-            AxCoPDFXCview1.SetProperty(sProp, vVal, 0 Or nCache)
+            AxCoPDFXCview1.SetProperty(sProp, vVal, gc_nFlushCacheNormal Or nCache)
         Catch ex As Exception
             ShowErrorMessage(Marshal.GetHRForException(ex))
         End Try

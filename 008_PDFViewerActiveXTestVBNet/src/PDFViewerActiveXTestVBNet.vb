@@ -489,7 +489,7 @@ Partial Public Class Form1
 			Return
 		End If
 
-		Dim nDocID As Object = 0
+		Dim vVisible As Object = 0
 		Dim pPropName As String, bSkip As Boolean
 		Try
 			' Refreshes g_nActiveDocID before it goes into the property path.
@@ -499,7 +499,7 @@ Partial Public Class Form1
 			Return
 		End Try
 
-		Dim sDocID As String = e.Item.SubItems(1).Text
+		Dim sItemID As String = e.Item.SubItems(1).Text
 
 		If e.Item.ListView.Name = ListView_View1.Name Then
 			pPropName = "View."
@@ -509,26 +509,26 @@ Partial Public Class Form1
 			' "Documents[#7].View.Panes[#3].Visible".
 			pPropName = "Documents[#" + Me.g_nActiveDocID.ToString + "].View."
 		End If
-		pPropName = pPropName + e.Item.SubItems(2).Text + "s[#" + sDocID + "].Visible"
-		If Not TryGetProperty(pPropName, nDocID) Then Return
+		pPropName = pPropName + e.Item.SubItems(2).Text + "s[#" + sItemID + "].Visible"
+		If Not TryGetProperty(pPropName, vVisible) Then Return
 
 		Dim bCurState As Boolean
-		If nDocID = 0 Then
+		If vVisible = 0 Then
 			bCurState = False
 		Else
 			bCurState = True
 		End If
 		bSkip = (bCurState ^ e.Item.Checked) = 0
 		If Not bSkip Then
-			Dim nDocIDOut As Object
+			Dim vNewVisible As Object
 			If e.Item.Checked Then
-				nDocIDOut = 1
+				vNewVisible = 1
 			Else
-				nDocIDOut = 0
+				vNewVisible = 0
 			End If
 
 			Try
-				Me.AxCoPDFXCview1.SetProperty(pPropName, nDocIDOut)
+				Me.AxCoPDFXCview1.SetProperty(pPropName, vNewVisible)
 			Catch ex As Exception
 				ShowErrorMessage(Marshal.GetHRForException(ex))
 			End Try
@@ -652,7 +652,7 @@ Public Class IStreamWrapper
 
 	End Sub
 
-	Private Sub Stat(ByRef pstatstg As System.Runtime.InteropServices.ComTypes.STATSTG, ByVal ByValgrfStatFlag As Integer) Implements System.Runtime.InteropServices.ComTypes.IStream.Stat
+	Private Sub Stat(ByRef pstatstg As System.Runtime.InteropServices.ComTypes.STATSTG, ByVal grfStatFlag As Integer) Implements System.Runtime.InteropServices.ComTypes.IStream.Stat
 		pstatstg = New System.Runtime.InteropServices.ComTypes.STATSTG
 	End Sub
 

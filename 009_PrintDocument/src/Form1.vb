@@ -25,7 +25,7 @@ Public Partial Class Form1
     End Sub
 
     Private Sub BBrowseSource_Click(ByVal sender As Object, ByVal e As EventArgs) Handles BBrowseSource.Click
-        Dim ERet As Integer
+        Dim nDocID As Integer
 
         If openFileDialog1.ShowDialog = DialogResult.OK Then
             TBSourceFileName.Text = openFileDialog1.FileName
@@ -35,7 +35,7 @@ Public Partial Class Form1
         End If
 
         Try
-            AxCoPDFXCview1.OpenDocument(TBSourceFileName.Text, "", ERet, 0)
+            AxCoPDFXCview1.OpenDocument(TBSourceFileName.Text, "", nDocID, 0)
         Catch ex As Exception
             ' GetHRForException turns the caught COM exception back into its HRESULT, so the
             ' engine can describe it in its own words.
@@ -155,7 +155,7 @@ Public Partial Class Form1
         rb_printExactly.Checked = True
     End Sub
 
-    Private Sub cb_printExactly_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rb_printExactly.CheckedChanged
+    Private Sub rb_printExactly_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rb_printExactly.CheckedChanged
         If rb_printExactly.Checked Then
             t_printExactly.Focus()
         End If

@@ -24,8 +24,8 @@ Public Class Form1
       Exit Sub
     End If
     Try
-      Dim lWorkStatus As Integer
-      AxCoPDFXCview1.OpenDocument(TBSourceFileName.Text, "", lWorkStatus, 0)
+      Dim nDocID As Integer
+      AxCoPDFXCview1.OpenDocument(TBSourceFileName.Text, "", nDocID, 0)
 
     Catch ex As Exception
       ' Turn the COM exception back into an HRESULT so the viewer can describe it.
