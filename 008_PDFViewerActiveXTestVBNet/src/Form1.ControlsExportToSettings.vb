@@ -1,11 +1,6 @@
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    ''' <summary>
-    ''' WithEvents lets handlers bind to these controls through Handles clauses. Assigning a new
-    ''' object to one of these fields moves those bindings to the new object and unhooks the old
-    ''' one.
-    ''' </summary>
     Private WithEvents b_PrintDlg As System.Windows.Forms.Button
     Private WithEvents label17 As System.Windows.Forms.Label
     Private WithEvents cb_DenyExport As System.Windows.Forms.CheckBox

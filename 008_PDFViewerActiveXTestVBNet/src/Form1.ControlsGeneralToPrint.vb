@@ -27,10 +27,6 @@ Partial Public Class Form1
     Private WithEvents label6 As System.Windows.Forms.Label
     Private WithEvents cb_SelectPagesZoom As System.Windows.Forms.ComboBox
     Private WithEvents cob_PagesLayout As System.Windows.Forms.ComboBox
-    ''' <summary>
-    ''' NumericUpDown.Value is a Decimal bounded by Minimum and Maximum, so it needs converting
-    ''' before use as a page number. Setting it outside that range throws.
-    ''' </summary>
     Private WithEvents nud_GoToPage As System.Windows.Forms.NumericUpDown
     Private WithEvents l_CurrentPage As System.Windows.Forms.Label
     Private WithEvents label12 As System.Windows.Forms.Label

@@ -12,10 +12,6 @@ Partial Public Class Form1
     Private components As System.ComponentModel.IContainer
 
     Friend WithEvents Label13 As System.Windows.Forms.Label
-    ''' <summary>
-    ''' This field and the other control fields stay Nothing until InitializeComponent runs in
-    ''' the constructor.
-    ''' </summary>
     Friend WithEvents AxCoPDFXCview1 As AxPDFXCviewAxLib.AxCoPDFXCview
     Friend WithEvents GroupBox7 As System.Windows.Forms.GroupBox
     Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
@@ -30,9 +26,6 @@ Partial Public Class Form1
     Private Const gc_nFlushCacheNormal As Integer = 0
     Private Const gc_nNoFlushDoc As Integer = 4
     Private Const gc_nNoFlushBars As Integer = 2
-    ''' <summary>
-    ''' Starts False, so no notification is skipped until code sets it.
-    ''' </summary>
     Private m_bSkipNotifications As Boolean = False
     Private ProcessOnParamChanged As Boolean = True
 
@@ -90,9 +83,6 @@ Partial Public Class Form1
     Private aLangValue() As Integer = {0, -1, 1031, 1036, 1048, 3082, 1028, 2052, 1049}
 
 
-    ''' <summary>
-    ''' Integer fields start at 0 and Boolean fields at False until code assigns them.
-    ''' </summary>
     Private g_nActiveDocID As Integer
     Private g_bActiveDocChanged As Boolean
 
@@ -101,10 +91,6 @@ Partial Public Class Form1
     'restored later when a command is completed.
     Private processingDoc As Boolean = False
 
-    ''' <summary>
-    ''' InitializeComponent must run before any member touches a control field, because those
-    ''' fields are Nothing until it creates and wires them.
-    ''' </summary>
     Public Sub New()
         InitializeComponent()
     End Sub
@@ -112,14 +98,9 @@ Partial Public Class Form1
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        ' components is Nothing when the designer added no components that need disposal, so
-        ' the check avoids a NullReferenceException. Disposing only when disposing is True
-        ' keeps the finalizer path from touching managed objects.
         If disposing AndAlso components IsNot Nothing Then
             components.Dispose()
         End If
-        ' Always runs, even when components is Nothing, so the base Form still releases its
-        ' window handle and child controls.
         MyBase.Dispose(disposing)
     End Sub
 End Class

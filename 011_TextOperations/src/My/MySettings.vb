@@ -10,10 +10,6 @@ Namespace My
     Partial Friend NotInheritable Class MySettings
         Inherits Global.System.Configuration.ApplicationSettingsBase
 
-        ''' <summary>
-        ''' Wrapped by Synchronized so the shared instance can be read and written from several
-        ''' threads.
-        ''' </summary>
         Private Shared defaultInstance As MySettings = CType(Global.System.Configuration.ApplicationSettingsBase.Synchronized(New MySettings()), MySettings)
 
 #Region "My.Settings Auto-Save Functionality"
