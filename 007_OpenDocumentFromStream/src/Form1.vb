@@ -8,7 +8,7 @@ Public Class Form1
     Public Sub ShowErrorMessage(ByVal HResult As Integer)
         Dim errString As String
         errString = ""
-        If (HResult) <> 0 Then
+        If HResult <> 0 Then
             Try
                 AxCoPDFXCview1.GetTextFromResult(HResult, errString)
                 MessageBox.Show(errString)

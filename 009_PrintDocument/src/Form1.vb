@@ -57,7 +57,7 @@ Public Partial Class Form1
 
         ' The control reports that no document is open with a negative handle.
         If DocHandle < 0 Then
-            MessageBox.Show(("There are no opened document."), "Error")
+            MessageBox.Show("There are no opened document.", "Error")
             Exit Sub
         End If
 
@@ -81,7 +81,7 @@ Public Partial Class Form1
         End Try
 
         If DocHandle < 0 Then
-            MessageBox.Show(("There are no opened document."), "Error")
+            MessageBox.Show("There are no opened document.", "Error")
             Exit Sub
         End If
 
